@@ -171,4 +171,14 @@ Module ModulStart
         ' reports that there is no folder.
         Return ""
     End Function
+
+    Public Sub Zip(ByVal PutPapkaSave As String, ByVal PutZip As String)
+        'Замена существующего ZIP: диалог сохранения уже спросил об этом
+        If File.Exists(PutZip) Then File.Delete(PutZip)
+        ZipFile.CreateFromDirectory(PutPapkaSave, PutZip)
+    End Sub
+
+    Public Sub UnZip(ByVal PutZip As String, ByVal PutPapkaSave As String)
+        ZipFile.ExtractToDirectory(PutZip, PutPapkaSave)
+    End Sub
 End Module
