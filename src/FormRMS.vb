@@ -21,4 +21,8 @@ Partial Public Class FormRMS
         MSGNetFolderExport.Text = If(Ru, My.Resources.Russian.MSGNetFolderExport, My.Resources.English.MSGNetFolderExport)
     End Sub
 
+    Private Sub Button_RMS_Click(sender As Object, e As EventArgs) Handles Button_RMS.Click
+        SubStart()
+    End Sub
+
 End Class
