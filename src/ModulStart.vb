@@ -25,6 +25,11 @@ Module ModulStart
 
             StartImport(PutPapkaSave)
 
+            'Ошибка импорта (например, повреждённый ZIP): убираем индикатор и сообщаем её
+            If Err.Number <> 0 Then
+                FormRMS.ProgressBar.Visible = False
+                MsgBox(Err.Description, MsgBoxStyle.Critical, FormRMS.Text)
+            End If
         End If
     End Sub
     Public Sub StartExport(ByVal PutPapkaSave As String)
@@ -65,8 +70,14 @@ Module ModulStart
             'Получение пути для сохранения ZIP
             Dim PutZip As String = FormRMS.SaveFileDialog1.FileName
             FormRMS.ProgressBar.Visible = True
+            Err.Clear()
             Zip(PutPapkaSave, PutZip)
             FormRMS.ProgressBar.Visible = False
+            'ZIP не создан: сообщаем ошибку вместо сообщения об успехе
+            If Err.Number <> 0 Then
+                MsgBox(Err.Description, MsgBoxStyle.Critical, FormRMS.Text)
+                Exit Sub
+            End If
 
 
             MsgBox(FormRMS.MSGExport.Text, MsgBoxStyle.OkOnly, FormRMS.Text)
@@ -76,7 +87,7 @@ Module ModulStart
     End Sub
     ''' <summary>
     ''' This procedure has no error handler of its own, so a failure ends it and control returns to
-    ''' SubStart, which resumes after the call.
+    ''' SubStart, which resumes after the call, hides the progress bar and shows the error.
     ''' </summary>
     Public Sub StartImport(ByVal PutPapkaSave As String)
         If GetPocccess("Revers") Then
