@@ -34,7 +34,7 @@ Module ModulStart
     End Sub
     Public Sub StartExport(ByVal PutPapkaSave As String)
         On Error Resume Next
-        If GetPocccess("Revers") Then
+        If GetProcess("Revers") Then
             MsgBox(FormRMS.MSGCloseProgramm.Text, MsgBoxStyle.Critical, FormRMS.Text)
             Exit Sub
         End If
@@ -42,7 +42,7 @@ Module ModulStart
 
         If FormRMS.RadioButton_Ver4.Checked = True Then
             ' The ReversForm process is checked only for version 4.
-            If GetPocccess("ReversForm") Then
+            If GetProcess("ReversForm") Then
                 MsgBox(FormRMS.MSGCloseReversFormat.Text, MsgBoxStyle.Critical, FormRMS.Text)
                 Exit Sub
             End If
@@ -90,13 +90,13 @@ Module ModulStart
     ''' SubStart, which resumes after the call, hides the progress bar and shows the error.
     ''' </summary>
     Public Sub StartImport(ByVal PutPapkaSave As String)
-        If GetPocccess("Revers") Then
+        If GetProcess("Revers") Then
             MsgBox(FormRMS.MSGCloseProgramm.Text, MsgBoxStyle.Critical, FormRMS.Text)
             Exit Sub
         End If
 
         If FormRMS.RadioButton_Ver4.Checked = True Then
-            If GetPocccess("ReversForm") Then
+            If GetProcess("ReversForm") Then
                 MsgBox(FormRMS.MSGCloseReversFormat.Text, MsgBoxStyle.Critical, FormRMS.Text)
                 Exit Sub
             End If
@@ -147,7 +147,7 @@ Module ModulStart
             MsgBox(FormRMS.MSGImport.Text, MsgBoxStyle.OkOnly, FormRMS.Text)
         End If
     End Sub
-    Public Function GetPocccess(ByVal NameProc) As Boolean
+    Public Function GetProcess(ByVal NameProc) As Boolean
         On Error Resume Next
         Dim progs() As Process
         Dim retVal As Boolean

@@ -119,9 +119,9 @@ Public Class ModulStartTests
     End Sub
 
     <Fact>
-    Public Sub GetPocccessFindsOnlyRunningProcesses()
-        Assert.True(GetPocccess(Process.GetCurrentProcess().ProcessName))
-        Assert.False(GetPocccess("NoSuchProcess" & Path.GetRandomFileName()))
+    Public Sub GetProcessFindsOnlyRunningProcesses()
+        Assert.True(GetProcess(Process.GetCurrentProcess().ProcessName))
+        Assert.False(GetProcess("NoSuchProcess" & Path.GetRandomFileName()))
     End Sub
 
 End Class
